@@ -9,19 +9,13 @@ Public Class JobTests
         NewDatabase(Seed)
         Dim splashShown As Boolean, title As String = Nothing, vehicles As String() = Nothing, types As String() = Nothing, rows As Integer
         WhenShown(Of SplashForm)(Sub(splash) splashShown = True)
-        WhenShown(Of MainForm)(
+        RunMain(
             Sub(main)
                 title = main.Text
                 vehicles = NodeTexts(main.VehicleTreeView)
                 types = NodeTexts(main.ServiceTypeTreeView)
                 rows = main.ServiceDataGridView.RowCount
-                main.Close()
             End Sub)
-
-        Using watchdog As Timer = CloseAllAfter(20)
-            AppManager.Main()
-            Assert.Null(watchdog.Tag)
-        End Using
 
         Assert.True(splashShown)
         Assert.Equal("RenreRel Vehicle Maintenance 1.0", title)
@@ -133,13 +127,13 @@ Public Class JobTests
             Dim question As Func(Of String) = WhenMessage(DialogResult.No)
             main.DeleteServiceToolStripButton.PerformClick()
             Assert.Equal("Are you sure you want to delete this service record?", question())
-            Assert.Equal(5, CInt(Scalar("SELECT COUNT(*) FROM Service")))
+            Assert.Equal(5, CInt(AccessQuery.ExecuteScalar("SELECT COUNT(*) FROM Service")))
 
             main.ServiceDataGridView.CurrentCell = main.ServiceDataGridView.Rows(1).Cells("ServiceDate")
             WhenMessage(DialogResult.Yes)
             main.DeleteServiceToolStripButton.PerformClick()
             Assert.Equal({1, 4, 3, 2}, GridIds(main))
-            Assert.Equal(4, CInt(Scalar("SELECT COUNT(*) FROM Service")))
+            Assert.Equal(4, CInt(AccessQuery.ExecuteScalar("SELECT COUNT(*) FROM Service")))
         End Using
     End Sub
 
@@ -196,7 +190,7 @@ Public Class JobTests
             main.ServiceTypesToolStripMenuItem.PerformClick()
 
             Assert.Equal({"All Service Types", "Joe's Oil", "Oil Change", "Tires"}, NodeTexts(main.ServiceTypeTreeView))
-            Assert.Equal("Joe's Oil", Scalar("SELECT ServiceType FROM ServiceType WHERE ServiceTypeID = 3"))
+            Assert.Equal("Joe's Oil", AccessQuery.ExecuteScalar("SELECT ServiceType FROM ServiceType WHERE ServiceTypeID = 3"))
         End Using
     End Sub
 

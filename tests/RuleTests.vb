@@ -51,7 +51,7 @@ Public Class ServiceDialogRules
 
             main.AddServiceToolStripButton.PerformClick()
 
-            Assert.Equal(0, Scalar("SELECT Mileage FROM Service WHERE ServiceID = 6"))
+            Assert.Equal(0, AccessQuery.ExecuteScalar("SELECT Mileage FROM Service WHERE ServiceID = 6"))
         End Using
     End Sub
 
@@ -68,7 +68,7 @@ Public Class ServiceDialogRules
 
             main.AddServiceToolStripButton.PerformClick()
 
-            Assert.Equal(5, CInt(Scalar("SELECT COUNT(*) FROM Service")))
+            Assert.Equal(5, CInt(AccessQuery.ExecuteScalar("SELECT COUNT(*) FROM Service")))
             Assert.Equal(5, main.ServiceDataGridView.RowCount)
         End Using
     End Sub
@@ -112,9 +112,9 @@ Public Class LookupRules
             OnNode(main, main.ServiceTypesToolStripMenuItem, "2", Function(lookup) lookup.EditButton)
 
             Assert.Equal({"Car", "Honda", "Civic", "2019", "VIN2", "LIC2", #3/15/2019#, "18000"}, vehicleShown)
-            Assert.Equal("Joe's Car", Scalar("SELECT VehicleName FROM Vehicle WHERE VehicleID = 2"))
+            Assert.Equal("Joe's Car", AccessQuery.ExecuteScalar("SELECT VehicleName FROM Vehicle WHERE VehicleID = 2"))
             Assert.Equal("Tires", typeShown)
-            Assert.Equal("Tyres", Scalar("SELECT ServiceType FROM ServiceType WHERE ServiceTypeID = 2"))
+            Assert.Equal("Tyres", AccessQuery.ExecuteScalar("SELECT ServiceType FROM ServiceType WHERE ServiceTypeID = 2"))
         End Using
     End Sub
 
@@ -126,12 +126,12 @@ Public Class LookupRules
 
             WhenMessage(DialogResult.Yes)
             OnNode(main, main.ViewVehiclesToolStripMenuItem, "1", Function(lookup) lookup.RemoveButton)
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Vehicle WHERE VehicleID = 1")))
+            Assert.Equal(0, CInt(AccessQuery.ExecuteScalar("SELECT COUNT(*) FROM Vehicle WHERE VehicleID = 1")))
             Assert.Equal({5, 2}, GridIds(main))
 
             WhenMessage(DialogResult.Yes)
             OnNode(main, main.ServiceTypesToolStripMenuItem, "2", Function(lookup) lookup.RemoveButton)
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM ServiceType WHERE ServiceTypeID = 2")))
+            Assert.Equal(0, CInt(AccessQuery.ExecuteScalar("SELECT COUNT(*) FROM ServiceType WHERE ServiceTypeID = 2")))
             Assert.Equal({5, 2}, GridIds(main))
         End Using
     End Sub
@@ -162,10 +162,10 @@ Public Class LookupRules
 
             Assert.Equal("You must enter a vehicle name.", vehicleMessage())
             Assert.True(vehicleStayed)
-            Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM Vehicle")))
+            Assert.Equal(3, CInt(AccessQuery.ExecuteScalar("SELECT COUNT(*) FROM Vehicle")))
             Assert.Equal("You must enter a value.", typeMessage())
             Assert.True(typeStayed)
-            Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM ServiceType")))
+            Assert.Equal(2, CInt(AccessQuery.ExecuteScalar("SELECT COUNT(*) FROM ServiceType")))
         End Using
     End Sub
 
@@ -173,27 +173,11 @@ End Class
 
 Public Class StartRules
 
-    ''' <summary>
-    ''' Runs Main, closing MainForm once it shows, and returns whether it showed.
-    ''' </summary>
-    Private Shared Function RunMain() As Boolean
-        Dim shown As Boolean
-        WhenShown(Of MainForm)(
-            Sub(main)
-                shown = True
-                main.Close()
-            End Sub)
-        Using watchdog As Timer = CloseAllAfter(20)
-            AppManager.Main()
-        End Using
-        Return shown
-    End Function
-
     <Fact>
     Public Sub MainSetsAnotherVersionTo1_0AndReportsAFailedUpdate()
         NewDatabase(Seed & "UPDATE Version SET Version = '0.9';")
         Assert.True(RunMain())
-        Assert.Equal("1.0", Scalar("SELECT Version FROM Version"))
+        Assert.Equal("1.0", AccessQuery.ExecuteScalar("SELECT Version FROM Version"))
 
         NewDatabase(Seed & "UPDATE Version SET Version = '0.9'; CREATE TRIGGER ReadOnly BEFORE UPDATE ON Version BEGIN SELECT RAISE(ABORT, 'read-only'); END;")
         Dim message As Func(Of String) = WhenMessage(DialogResult.OK)

@@ -42,17 +42,17 @@ Module TestHelpers
     End Sub
 
     ''' <summary>
-    ''' Once this thread's message loop shows a form of type T, runs answer on it, once.
+    ''' Once this thread's message loop shows a form that match accepts, runs answer on it, once.
     ''' </summary>
-    Sub WhenShown(Of T As Form)(ByVal answer As Action(Of T))
+    Private Sub WhenOpen(ByVal match As Func(Of Form, Boolean), ByVal answer As Action(Of Form))
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
                 For Each form As Form In Application.OpenForms
-                    If TypeOf form Is T AndAlso form.Visible Then
+                    If match(form) AndAlso form.Visible Then
                         timer.Stop()
                         timer.Dispose()
-                        answer(DirectCast(form, T))
+                        answer(form)
                         Exit For
                     End If
                 Next
@@ -60,25 +60,20 @@ Module TestHelpers
         timer.Start()
     End Sub
 
+    Sub WhenShown(Of T As Form)(ByVal answer As Action(Of T))
+        WhenOpen(Function(form) TypeOf form Is T, Sub(form) answer(DirectCast(form, T)))
+    End Sub
+
     ''' <summary>
     ''' Answers the next message box with the button given, and returns its text as it was shown.
     ''' </summary>
     Function WhenMessage(ByVal button As DialogResult) As Func(Of String)
         Dim shown As String = Nothing
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each form As Form In Application.OpenForms
-                    If form.GetType().Name = "MessageBoxForm" AndAlso form.Visible Then
-                        timer.Stop()
-                        timer.Dispose()
-                        shown = CStr(form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form))
-                        form.DialogResult = button
-                        Exit For
-                    End If
-                Next
-            End Sub
-        timer.Start()
+        WhenOpen(Function(form) form.GetType().Name = "MessageBoxForm",
+            Sub(form)
+                shown = CStr(form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form))
+                form.DialogResult = button
+            End Sub)
         Return Function() shown
     End Function
 
@@ -100,8 +95,23 @@ Module TestHelpers
         Return timer
     End Function
 
-    Function Scalar(ByVal query As String) As Object
-        Return AccessQuery.ExecuteScalar(query)
+    ''' <summary>
+    ''' Runs AppManager.Main, hands MainForm to inspect once it shows, then closes it. Fails when a
+    ''' message loop does not end by itself; returns whether MainForm showed.
+    ''' </summary>
+    Function RunMain(Optional ByVal inspect As Action(Of MainForm) = Nothing) As Boolean
+        Dim shown As Boolean
+        WhenShown(Of MainForm)(
+            Sub(main)
+                shown = True
+                inspect?.Invoke(main)
+                main.Close()
+            End Sub)
+        Using watchdog As Timer = CloseAllAfter(20)
+            AppManager.Main()
+            Assert.Null(watchdog.Tag)
+        End Using
+        Return shown
     End Function
 
     ''' <summary>
