@@ -81,6 +81,7 @@ Friend Class LookupForm
                     LoadLookupTreeView()
                 End If
             End With
+            editForm.Dispose()
             editForm = Nothing
         ElseIf _lookupType = LookupTypeValue.Vehicle Then
             Dim vehicleForm As VehicleEditForm = New VehicleEditForm
@@ -90,6 +91,7 @@ Friend Class LookupForm
                     LoadLookupTreeView()
                 End If
             End With
+            vehicleForm.Dispose()
             vehicleForm = Nothing
         End If
 
@@ -113,6 +115,7 @@ Friend Class LookupForm
                     LoadLookupTreeView()
                 End If
             End With
+            editForm.Dispose()
             editForm = Nothing
         ElseIf _lookupType = LookupTypeValue.Vehicle Then
             Dim vehicleForm As VehicleEditForm = New VehicleEditForm
@@ -124,6 +127,7 @@ Friend Class LookupForm
                     LoadLookupTreeView()
                 End If
             End With
+            vehicleForm.Dispose()
             vehicleForm = Nothing
         End If
 

@@ -184,6 +184,7 @@ Friend Class MainForm
             LoadServices()
         End If
 
+        addServiceForm.Dispose()
         addServiceForm = Nothing
     End Sub
 
@@ -201,6 +202,7 @@ Friend Class MainForm
             End If
         End With
 
+        editServiceForm.Dispose()
         editServiceForm = Nothing
     End Sub
 
@@ -240,6 +242,7 @@ Friend Class MainForm
             .AboutForm = True
             .ShowDialog()
         End With
+        aboutForm.Dispose()
     End Sub
 
     Private Sub DonateToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DonateToolStripButton.Click
@@ -275,6 +278,7 @@ Friend Class MainForm
         LoadServiceTypeTreeView()
         LoadServices()
 
+        lookupForm.Dispose()
         lookupForm = Nothing
     End Sub
 
@@ -311,6 +315,7 @@ Friend Class MainForm
         LoadVehicleTreeView()
         LoadServices()
 
+        lookupForm.Dispose()
         lookupForm = Nothing
     End Sub
 End Class

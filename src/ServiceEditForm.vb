@@ -130,6 +130,7 @@ Friend Class ServiceEditForm
         ' The list reloads however the lookup dialog closed, so added or renamed types appear.
         ' Because no value is passed, the selection is reset to 0.
         LoadCombo(ServiceTypeComboBox)
+        lookupForm.Dispose()
         lookupForm = Nothing
     End Sub
 
@@ -141,6 +142,7 @@ Friend Class ServiceEditForm
         End With
         ' As with service types, the vehicle list reloads and its selection is reset to 0.
         LoadCombo(VehicleNameComboBox)
+        lookupForm.Dispose()
         lookupForm = Nothing
     End Sub
 

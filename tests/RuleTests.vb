@@ -91,6 +91,28 @@ Public Class LookupRules
     End Sub
 
     <Fact>
+    Public Sub ALookupDialogAndTheEditDialogOpenedFromItAreDisposedOnceClosed()
+        NewDatabase(Seed)
+        Using main As New MainForm
+            main.Show()
+            Dim lookupForm As LookupForm = Nothing, editForm As LookupEditForm = Nothing
+            WhenShown(Of LookupEditForm)(
+                Sub(dialog)
+                    editForm = dialog
+                    dialog.Cancel_Button.PerformClick()
+                End Sub)
+            OnNode(main, main.ServiceTypesToolStripMenuItem, "1",
+                Function(lookup)
+                    lookupForm = lookup
+                    Return lookup.AddButton
+                End Function)
+
+            Assert.True(lookupForm.IsDisposed)
+            Assert.True(editForm.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EditLoadsTheSelectedRowAndUpdatesIt()
         NewDatabase(Seed)
         Using main As New MainForm
