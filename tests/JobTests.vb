@@ -1,3 +1,5 @@
+Imports System.Reflection
+
 ''' <summary>
 ''' One test for each job of the program, driven through the form or entry point that a user
 ''' starts it from.
@@ -256,6 +258,23 @@ Public Class JobTests
             Application.Run(main)
 
             Assert.Null(watchdog.Tag)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClickingATabPageReloadsItsTree()
+        NewDatabase(Seed)
+        Using main As New MainForm
+            main.Show()
+            AccessQuery.ExecuteNonQuery("INSERT INTO Vehicle (VehicleName) VALUES ('Van')")
+            AccessQuery.ExecuteNonQuery("INSERT INTO ServiceType (ServiceType) VALUES ('Brakes')")
+            Dim click As MethodInfo = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+
+            click.Invoke(main.VehicleTabPage, {EventArgs.Empty})
+            click.Invoke(main.ServiceTypesTabPage, {EventArgs.Empty})
+
+            Assert.Equal({"All Vehicles", "Bike", "Car", "Truck", "Van"}, NodeTexts(main.VehicleTreeView))
+            Assert.Equal({"All Service Types", "Brakes", "Oil Change", "Tires"}, NodeTexts(main.ServiceTypeTreeView))
         End Using
     End Sub
 
