@@ -25,6 +25,7 @@ Class AccessQuery
             Return sqlReader
 
         Catch ex As Exception
+            sqlConnection.Close()
             Throw
 
         Finally

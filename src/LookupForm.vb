@@ -44,6 +44,7 @@ Friend Class LookupForm
             End With
             LookupTreeView.Nodes.Add(node)
         End While
+        reader.Close()
         reader = Nothing
         node = Nothing
 

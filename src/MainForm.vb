@@ -89,6 +89,7 @@ Friend Class MainForm
                 DeleteServiceToolStripButton.Enabled = False
             End If
         End With
+        servicesDataReader.Close()
         servicesDataReader = Nothing
     End Sub
 
@@ -129,6 +130,7 @@ Friend Class MainForm
         End With
 
         'Release the vehiclesDataReader
+        vehiclesDataReader.Close()
         vehiclesDataReader = Nothing
         vehicleNode = Nothing
     End Sub
@@ -167,6 +169,7 @@ Friend Class MainForm
         End With
 
         'Release the serviceTypesDataReader
+        serviceTypesDataReader.Close()
         serviceTypesDataReader = Nothing
         serviceTypeNode = Nothing
     End Sub

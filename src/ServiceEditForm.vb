@@ -53,6 +53,7 @@ Friend Class ServiceEditForm
             LoadCombo(ServiceTypeComboBox, CInt(serviceReader("ServiceTypeID")))
             NotesTextBox.Text = CStr(serviceReader("Notes"))
         End While
+        serviceReader.Close()
         serviceReader = Nothing
     End Sub
 

@@ -51,6 +51,7 @@ Friend Class VehicleEditForm
             PurchaseDateTimePicker.Value = odrItem("PurchaseDate")
             PurchasePriceTextBox.Text = odrItem("PurchasePrice")
         End While
+        odrItem.Close()
         odrItem = Nothing
     End Sub
 

@@ -109,6 +109,10 @@ Namespace Global.System.Data.OleDb
                 Return OleDbConnection.AccessValue(_inner(ordinal))
             End Get
         End Property
+
+        Public Sub Close()
+            _inner.Close()
+        End Sub
     End Class
 
     Friend Class OleDbDataAdapter
@@ -126,6 +130,9 @@ Namespace Global.System.Data.OleDb
             Using adapter As New SqliteDataAdapter(SelectCommand.Inner)
                 adapter.Fill(results)
             End Using
+            ' SQLite keeps the connection's file open while the command holds its statement, where
+            ' Close alone releases an OLE DB connection.
+            SelectCommand.Inner.Dispose()
             For Each column As DataColumn In results.Columns
                 table.Columns.Add(column.ColumnName, OleDbConnection.AccessType(column.DataType))
             Next

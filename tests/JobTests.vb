@@ -178,9 +178,11 @@ Public Class JobTests
         NewDatabase(Seed)
         Using main As New MainForm
             main.Show()
+            Dim openHandles As Integer = -1
             WhenShown(Of LookupForm)(
                 Sub(lookup)
                     lookup.AddButton.PerformClick()
+                    openHandles = OpenDatabaseHandles()
                     lookup.OK_Button.PerformClick()
                 End Sub)
             WhenShown(Of LookupEditForm)(
@@ -193,6 +195,7 @@ Public Class JobTests
 
             Assert.Equal({"All Service Types", "Joe's Oil", "Oil Change", "Tires"}, NodeTexts(main.ServiceTypeTreeView))
             Assert.Equal("Joe's Oil", AccessQuery.ExecuteScalar("SELECT ServiceType FROM ServiceType WHERE ServiceTypeID = 3"))
+            Assert.Equal(0, openHandles)
         End Using
     End Sub
 

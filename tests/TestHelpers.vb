@@ -25,13 +25,15 @@ Module TestHelpers
         "INSERT INTO Service (VehicleID, ServiceDate, Mileage, ServiceTypeID, Notes) VALUES (1, '2026-01-10 00:00:00', 51000, 1, 'fourth');" &
         "INSERT INTO Service (VehicleID, ServiceDate, Mileage, ServiceTypeID, Notes) VALUES (2, '2026-01-10 00:00:00', 11000, 2, 'fifth');"
 
+    Private file As String
+
     ''' <summary>
     ''' Points AppGlobal.connectionString at a new database holding the schema, then the seed.
     ''' </summary>
     Sub NewDatabase(Optional ByVal seed As String = "")
         Dim folder As String = Path.Combine(Path.GetTempPath(), "VehicleMaintenanceTests", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
-        Dim file As String = Path.Combine(folder, "VehicleMaintenance.accdb")
+        file = Path.Combine(folder, "VehicleMaintenance.accdb")
         Dim script As String = IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VehicleMaintenance.sql")) & vbLf & seed
         Using sqlite As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & file & """") With {.UseShellExecute = False, .RedirectStandardInput = True})
             sqlite.StandardInput.Write(script)
@@ -40,6 +42,16 @@ Module TestHelpers
         End Using
         AppGlobal.connectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & file & ";Persist Security Info=False;"
     End Sub
+
+    ''' <summary>
+    ''' How many handles this process holds open on the test's database file, as /proc lists them.
+    ''' </summary>
+    Function OpenDatabaseHandles() As Integer
+        Dim find As New ProcessStartInfo("find", "/proc/" & Process.GetCurrentProcess().Id & "/fd -lname """ & file & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using finder As Process = Process.Start(find)
+            Return finder.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+        End Using
+    End Function
 
     ''' <summary>
     ''' Once this thread's message loop shows a form that match accepts, runs answer on it, once.
