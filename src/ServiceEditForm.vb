@@ -90,12 +90,12 @@ Friend Class ServiceEditForm
 
     ''' <summary>
     ''' Normalises the typed mileage, so "12,345.6" parses to 12345.6 and is returned as "12345.6"
-    ''' with no group separator in the SQL. Blank or whitespace text is returned as typed, and
-    ''' ConvertDBZero handles it.
+    ''' with no group separator in the SQL. Blank or whitespace text is returned as "", which
+    ''' ConvertDBZero turns into 0.
     ''' </summary>
     Private Function MileageText() As String
         Dim text As String = MileageTextBox.Text
-        If String.IsNullOrWhiteSpace(text) Then Return text
+        If String.IsNullOrWhiteSpace(text) Then Return ""
         Return Decimal.Parse(text, NumberStyles.Number, CultureInfo.InvariantCulture).ToString(CultureInfo.InvariantCulture)
     End Function
 
@@ -149,10 +149,16 @@ Friend Class ServiceEditForm
 
     ''' <summary>
     ''' SaveItem runs before DialogResult is set, so if it throws, the lines after it never run and
-    ''' OK is not returned.
+    ''' OK is not returned. A mileage that is not a number is refused and the dialog stays open.
     ''' </summary>
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
-        SaveItem()
+        Try
+            SaveItem()
+        Catch ex As FormatException
+            MsgBox("You must enter a number for the mileage.", , "Error")
+            MileageTextBox.Focus()
+            Exit Sub
+        End Try
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

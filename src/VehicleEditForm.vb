@@ -106,7 +106,14 @@ Friend Class VehicleEditForm
             VehicleNameTextBox.Focus()
             Exit Sub
         End If
-        SaveItem()
+        ' A purchase price that is not a number is refused, and the dialog stays open.
+        Try
+            SaveItem()
+        Catch ex As InvalidCastException
+            MsgBox("You must enter a number for the purchase price.", , "Error")
+            PurchasePriceTextBox.Focus()
+            Exit Sub
+        End Try
         ' This runs only after SaveItem returns, so the caller sees OK only when the statement ran
         ' without an exception.
         Me.DialogResult = Windows.Forms.DialogResult.OK

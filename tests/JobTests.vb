@@ -77,10 +77,15 @@ Public Class JobTests
         NewDatabase(Seed)
         Using main As New MainForm
             main.Show()
+            Dim refused As Func(Of String) = Nothing, stayed As Boolean
             WhenShown(Of ServiceEditForm)(
                 Sub(dialog)
                     dialog.VehicleNameComboBox.SelectedValue = 3
                     dialog.ServiceDateTimePicker.Value = #3/1/2026 9:30:00 AM#
+                    dialog.MileageTextBox.Text = "12 km"
+                    refused = WhenMessage(DialogResult.OK)
+                    dialog.OK_Button.PerformClick()
+                    stayed = dialog.Visible
                     dialog.MileageTextBox.Text = "12,345.6"
                     dialog.ServiceTypeComboBox.SelectedValue = 2
                     dialog.NotesTextBox.Text = "new chain"
@@ -89,6 +94,8 @@ Public Class JobTests
 
             main.AddServiceToolStripButton.PerformClick()
 
+            Assert.Equal("You must enter a number for the mileage.", refused())
+            Assert.True(stayed)
             Assert.Equal({1, 5, 4, 3, 2, 6}, GridIds(main))
             Dim added As DataTable = AccessQuery.ExecuteDataTable("SELECT * FROM Service WHERE ServiceID = 6")
             Assert.Equal({3, #3/1/2026 9:30:00 AM#, 12346, 2, "new chain"}, added.Rows(0).ItemArray.Skip(1).ToArray())
@@ -144,7 +151,7 @@ Public Class JobTests
         NewDatabase(Seed)
         Using main As New MainForm
             main.Show()
-            Dim listed As String() = Nothing
+            Dim listed As String() = Nothing, refused As Func(Of String) = Nothing, stayed As Boolean
             WhenShown(Of LookupForm)(
                 Sub(lookup)
                     lookup.AddButton.PerformClick()
@@ -160,12 +167,18 @@ Public Class JobTests
                     dialog.VINTextBox.Text = "VIN4"
                     dialog.LicenseTextBox.Text = "LIC4"
                     dialog.PurchaseDateTimePicker.Value = #4/2/2020#
+                    dialog.PurchasePriceTextBox.Text = "30k"
+                    refused = WhenMessage(DialogResult.OK)
+                    dialog.OK_Button.PerformClick()
+                    stayed = dialog.Visible
                     dialog.PurchasePriceTextBox.Text = "30000"
                     dialog.OK_Button.PerformClick()
                 End Sub)
 
             main.ViewVehiclesToolStripMenuItem.PerformClick()
 
+            Assert.Equal("You must enter a number for the purchase price.", refused())
+            Assert.True(stayed)
             Assert.Equal({"Bike", "Car", "Joe's Van", "Truck"}, listed)
             Assert.Equal({"All Vehicles", "Bike", "Car", "Joe's Van", "Truck"}, NodeTexts(main.VehicleTreeView))
             Dim added As DataTable = AccessQuery.ExecuteDataTable("SELECT * FROM Vehicle WHERE VehicleID = 4")

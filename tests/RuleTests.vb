@@ -45,7 +45,7 @@ Public Class ServiceDialogRules
             main.Show()
             WhenShown(Of ServiceEditForm)(
                 Sub(dialog)
-                    dialog.MileageTextBox.Text = ""
+                    dialog.MileageTextBox.Text = "   "
                     dialog.OK_Button.PerformClick()
                 End Sub)
 
