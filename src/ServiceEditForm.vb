@@ -129,8 +129,8 @@ Friend Class ServiceEditForm
             .ShowDialog()
         End With
         ' The list reloads however the lookup dialog closed, so added or renamed types appear.
-        ' Because no value is passed, the selection is reset to 0.
-        LoadCombo(ServiceTypeComboBox)
+        ' The current selection is passed back, so the chosen type stays selected.
+        LoadCombo(ServiceTypeComboBox, CInt(ServiceTypeComboBox.SelectedValue))
         lookupForm.Dispose()
         lookupForm = Nothing
     End Sub
@@ -141,8 +141,8 @@ Friend Class ServiceEditForm
             .LookupType = LookupForm.LookupTypeValue.Vehicle
             .ShowDialog()
         End With
-        ' As with service types, the vehicle list reloads and its selection is reset to 0.
-        LoadCombo(VehicleNameComboBox)
+        ' As with service types, the vehicle list reloads and keeps its selection.
+        LoadCombo(VehicleNameComboBox, CInt(VehicleNameComboBox.SelectedValue))
         lookupForm.Dispose()
         lookupForm = Nothing
     End Sub
