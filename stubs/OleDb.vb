@@ -132,7 +132,7 @@ Namespace Global.System.Data.OleDb
             End Using
             ' SQLite keeps the connection's file open while the command holds its statement, where
             ' Close alone releases an OLE DB connection.
-            SelectCommand.Inner.Dispose()
+            SelectCommand.Dispose()
             For Each column As DataColumn In results.Columns
                 table.Columns.Add(column.ColumnName, OleDbConnection.AccessType(column.DataType))
             Next
