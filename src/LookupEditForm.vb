@@ -34,7 +34,7 @@ Class LookupEditForm
 
 
     'Must change setting of lookup type in LookupForm to use this form
-    Private Sub LocationForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LookupEditForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Record pre-fills the text box with the current name when a row is being edited.
         LookupTextBox.Text = _record

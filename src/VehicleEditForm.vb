@@ -19,7 +19,7 @@ Friend Class VehicleEditForm
     End Property
 
 #Region "Form Events"
-    Private Sub ServiceEditForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VehicleEditForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If _vehicleId = 0 Then
             Me.Text = "Add Vehicle"
             Me.Icon = AppGlobal.GetIconFromImage("VehicleMaintenance.table_add.png")
