@@ -24,10 +24,10 @@ Partial Class MainForm
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.HomeInventoryMenuStrip = New System.Windows.Forms.MenuStrip()
+        Me.VehicleMaintenanceMenuStrip = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.VehiclessToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.VehiclesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ViewVehiclesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LookupDataToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ServiceTypesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -36,7 +36,7 @@ Partial Class MainForm
         Me.DonateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.HomeInventoryToolStrip = New System.Windows.Forms.ToolStrip()
+        Me.VehicleMaintenanceToolStrip = New System.Windows.Forms.ToolStrip()
         Me.AddServiceToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.EditServiceToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.DeleteServiceToolStripButton = New System.Windows.Forms.ToolStripButton()
@@ -53,8 +53,8 @@ Partial Class MainForm
         Me.Mileage = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ServiceType = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.VehicleName = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.HomeInventoryMenuStrip.SuspendLayout()
-        Me.HomeInventoryToolStrip.SuspendLayout()
+        Me.VehicleMaintenanceMenuStrip.SuspendLayout()
+        Me.VehicleMaintenanceToolStrip.SuspendLayout()
         Me.MainSplitContainer.Panel1.SuspendLayout()
         Me.MainSplitContainer.Panel2.SuspendLayout()
         Me.MainSplitContainer.SuspendLayout()
@@ -64,15 +64,15 @@ Partial Class MainForm
         CType(Me.ServiceDataGridView, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'HomeInventoryMenuStrip
+        'VehicleMaintenanceMenuStrip
         '
-        Me.HomeInventoryMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.VehiclessToolStripMenuItem, Me.LookupDataToolStripMenuItem, Me.HelpToolStripMenuItem})
-        Me.HomeInventoryMenuStrip.Location = New System.Drawing.Point(0, 0)
-        Me.HomeInventoryMenuStrip.Name = "HomeInventoryMenuStrip"
-        Me.HomeInventoryMenuStrip.Padding = New System.Windows.Forms.Padding(5, 2, 0, 2)
-        Me.HomeInventoryMenuStrip.Size = New System.Drawing.Size(1008, 24)
-        Me.HomeInventoryMenuStrip.TabIndex = 0
-        Me.HomeInventoryMenuStrip.Text = "Home Inventory"
+        Me.VehicleMaintenanceMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.VehiclesToolStripMenuItem, Me.LookupDataToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.VehicleMaintenanceMenuStrip.Location = New System.Drawing.Point(0, 0)
+        Me.VehicleMaintenanceMenuStrip.Name = "VehicleMaintenanceMenuStrip"
+        Me.VehicleMaintenanceMenuStrip.Padding = New System.Windows.Forms.Padding(5, 2, 0, 2)
+        Me.VehicleMaintenanceMenuStrip.Size = New System.Drawing.Size(1008, 24)
+        Me.VehicleMaintenanceMenuStrip.TabIndex = 0
+        Me.VehicleMaintenanceMenuStrip.Text = "Home Inventory"
         '
         'FileToolStripMenuItem
         '
@@ -87,12 +87,12 @@ Partial Class MainForm
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(92, 22)
         Me.ExitToolStripMenuItem.Text = "E&xit"
         '
-        'VehiclessToolStripMenuItem
+        'VehiclesToolStripMenuItem
         '
-        Me.VehiclessToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewVehiclesToolStripMenuItem})
-        Me.VehiclessToolStripMenuItem.Name = "VehiclessToolStripMenuItem"
-        Me.VehiclessToolStripMenuItem.Size = New System.Drawing.Size(62, 20)
-        Me.VehiclessToolStripMenuItem.Text = "&Vehicles"
+        Me.VehiclesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewVehiclesToolStripMenuItem})
+        Me.VehiclesToolStripMenuItem.Name = "VehiclesToolStripMenuItem"
+        Me.VehiclesToolStripMenuItem.Size = New System.Drawing.Size(62, 20)
+        Me.VehiclesToolStripMenuItem.Text = "&Vehicles"
         '
         'ViewVehiclesToolStripMenuItem
         '
@@ -143,14 +143,14 @@ Partial Class MainForm
         Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(146, 22)
         Me.AboutToolStripMenuItem.Text = "&About..."
         '
-        'HomeInventoryToolStrip
+        'VehicleMaintenanceToolStrip
         '
-        Me.HomeInventoryToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddServiceToolStripButton, Me.EditServiceToolStripButton, Me.DeleteServiceToolStripButton, Me.DonateToolStripButton})
-        Me.HomeInventoryToolStrip.Location = New System.Drawing.Point(0, 24)
-        Me.HomeInventoryToolStrip.Name = "HomeInventoryToolStrip"
-        Me.HomeInventoryToolStrip.Size = New System.Drawing.Size(1008, 25)
-        Me.HomeInventoryToolStrip.TabIndex = 1
-        Me.HomeInventoryToolStrip.Text = "Home Inventory"
+        Me.VehicleMaintenanceToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddServiceToolStripButton, Me.EditServiceToolStripButton, Me.DeleteServiceToolStripButton, Me.DonateToolStripButton})
+        Me.VehicleMaintenanceToolStrip.Location = New System.Drawing.Point(0, 24)
+        Me.VehicleMaintenanceToolStrip.Name = "VehicleMaintenanceToolStrip"
+        Me.VehicleMaintenanceToolStrip.Size = New System.Drawing.Size(1008, 25)
+        Me.VehicleMaintenanceToolStrip.TabIndex = 1
+        Me.VehicleMaintenanceToolStrip.Text = "Home Inventory"
         '
         'AddServiceToolStripButton
         '
@@ -322,18 +322,18 @@ Partial Class MainForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1008, 732)
         Me.Controls.Add(Me.MainSplitContainer)
-        Me.Controls.Add(Me.HomeInventoryToolStrip)
-        Me.Controls.Add(Me.HomeInventoryMenuStrip)
+        Me.Controls.Add(Me.VehicleMaintenanceToolStrip)
+        Me.Controls.Add(Me.VehicleMaintenanceMenuStrip)
         Me.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.MainMenuStrip = Me.HomeInventoryMenuStrip
+        Me.MainMenuStrip = Me.VehicleMaintenanceMenuStrip
         Me.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.Name = "MainForm"
         Me.Text = "RenreRel Vehicle Maintenance"
-        Me.HomeInventoryMenuStrip.ResumeLayout(False)
-        Me.HomeInventoryMenuStrip.PerformLayout()
-        Me.HomeInventoryToolStrip.ResumeLayout(False)
-        Me.HomeInventoryToolStrip.PerformLayout()
+        Me.VehicleMaintenanceMenuStrip.ResumeLayout(False)
+        Me.VehicleMaintenanceMenuStrip.PerformLayout()
+        Me.VehicleMaintenanceToolStrip.ResumeLayout(False)
+        Me.VehicleMaintenanceToolStrip.PerformLayout()
         Me.MainSplitContainer.Panel1.ResumeLayout(False)
         Me.MainSplitContainer.Panel2.ResumeLayout(False)
         Me.MainSplitContainer.ResumeLayout(False)
@@ -345,15 +345,15 @@ Partial Class MainForm
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents HomeInventoryMenuStrip As System.Windows.Forms.MenuStrip
-    Friend WithEvents HomeInventoryToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents VehicleMaintenanceMenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents VehicleMaintenanceToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MainSplitContainer As System.Windows.Forms.SplitContainer
     Friend WithEvents AddServiceToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents EditServiceToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ServiceDataGridView As System.Windows.Forms.DataGridView
     Friend WithEvents DeleteServiceToolStripButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents VehiclessToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VehiclesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewVehiclesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -37,7 +37,7 @@ Partial Class ServiceEditForm
         Me.NotesLabel = New System.Windows.Forms.Label()
         Me.ServiceTypeLabel = New System.Windows.Forms.Label()
         Me.ServiceDateLabel = New System.Windows.Forms.Label()
-        Me.ItemNameLabel = New System.Windows.Forms.Label()
+        Me.VehicleNameLabel = New System.Windows.Forms.Label()
         Me.ImageOpenFileDialog = New System.Windows.Forms.OpenFileDialog()
         Me.ItemTabControl.SuspendLayout()
         Me.ServiceTabPage.SuspendLayout()
@@ -84,7 +84,7 @@ Partial Class ServiceEditForm
         Me.ServiceTabPage.Controls.Add(Me.NotesLabel)
         Me.ServiceTabPage.Controls.Add(Me.ServiceTypeLabel)
         Me.ServiceTabPage.Controls.Add(Me.ServiceDateLabel)
-        Me.ServiceTabPage.Controls.Add(Me.ItemNameLabel)
+        Me.ServiceTabPage.Controls.Add(Me.VehicleNameLabel)
         Me.ServiceTabPage.Location = New System.Drawing.Point(4, 24)
         Me.ServiceTabPage.Name = "ServiceTabPage"
         Me.ServiceTabPage.Padding = New System.Windows.Forms.Padding(3)
@@ -193,14 +193,14 @@ Partial Class ServiceEditForm
         Me.ServiceDateLabel.TabIndex = 3
         Me.ServiceDateLabel.Text = "Service Date:"
         '
-        'ItemNameLabel
+        'VehicleNameLabel
         '
-        Me.ItemNameLabel.AutoSize = True
-        Me.ItemNameLabel.Location = New System.Drawing.Point(28, 21)
-        Me.ItemNameLabel.Name = "ItemNameLabel"
-        Me.ItemNameLabel.Size = New System.Drawing.Size(49, 15)
-        Me.ItemNameLabel.TabIndex = 0
-        Me.ItemNameLabel.Text = "Vehicle:"
+        Me.VehicleNameLabel.AutoSize = True
+        Me.VehicleNameLabel.Location = New System.Drawing.Point(28, 21)
+        Me.VehicleNameLabel.Name = "VehicleNameLabel"
+        Me.VehicleNameLabel.Size = New System.Drawing.Size(49, 15)
+        Me.VehicleNameLabel.TabIndex = 0
+        Me.VehicleNameLabel.Text = "Vehicle:"
         '
         'ImageOpenFileDialog
         '
@@ -234,7 +234,7 @@ Partial Class ServiceEditForm
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
     Friend WithEvents ItemTabControl As System.Windows.Forms.TabControl
     Friend WithEvents ServiceTabPage As System.Windows.Forms.TabPage
-    Friend WithEvents ItemNameLabel As System.Windows.Forms.Label
+    Friend WithEvents VehicleNameLabel As System.Windows.Forms.Label
     Friend WithEvents ServiceDateLabel As System.Windows.Forms.Label
     Friend WithEvents ServiceTypeLabel As System.Windows.Forms.Label
     Friend WithEvents NotesTextBox As System.Windows.Forms.TextBox
