@@ -26,16 +26,16 @@ Friend Class MainForm
         End If
 
         'Set the toolbar images
-        AddServiceToolStripButton.Image = CType(AppGlobal.GetImage("VehicleMaintenance.table_add.png"), Drawing.Image)
+        AddServiceToolStripButton.Image = AppGlobal.GetImage("VehicleMaintenance.table_add.png")
         ' Together with the Add button line above, these replace the toolbar images that the
         ' designer set from the form's resources. The menu items had no images until now.
-        EditServiceToolStripButton.Image = CType(AppGlobal.GetImage("VehicleMaintenance.table_edit.png"), Drawing.Image)
-        DeleteServiceToolStripButton.Image = CType(AppGlobal.GetImage("VehicleMaintenance.table_delete.png"), Drawing.Image)
-        ViewVehiclesToolStripMenuItem.Image = CType(AppGlobal.GetImage("VehicleMaintenance.car.png"), Drawing.Image)
-        ServiceTypesToolStripMenuItem.Image = CType(AppGlobal.GetImage("VehicleMaintenance.table.png"), Drawing.Image)
-        OnlineHelpToolStripMenuItem.Image = CType(AppGlobal.GetImage("VehicleMaintenance.help.png"), Drawing.Image)
-        DonateToolStripMenuItem.Image = CType(AppGlobal.GetImage("VehicleMaintenance.money.png"), Drawing.Image)
-        DonateToolStripButton.Image = CType(AppGlobal.GetImage("VehicleMaintenance.money.png"), Drawing.Image)
+        EditServiceToolStripButton.Image = AppGlobal.GetImage("VehicleMaintenance.table_edit.png")
+        DeleteServiceToolStripButton.Image = AppGlobal.GetImage("VehicleMaintenance.table_delete.png")
+        ViewVehiclesToolStripMenuItem.Image = AppGlobal.GetImage("VehicleMaintenance.car.png")
+        ServiceTypesToolStripMenuItem.Image = AppGlobal.GetImage("VehicleMaintenance.table.png")
+        OnlineHelpToolStripMenuItem.Image = AppGlobal.GetImage("VehicleMaintenance.help.png")
+        DonateToolStripMenuItem.Image = AppGlobal.GetImage("VehicleMaintenance.money.png")
+        DonateToolStripButton.Image = AppGlobal.GetImage("VehicleMaintenance.money.png")
 
     End Sub
 
