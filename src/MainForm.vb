@@ -193,7 +193,7 @@ Friend Class MainForm
 
     Private Sub EditService()
         Dim editServiceForm As New ServiceEditForm
-        'Load the selected Service into the frmItem form
+        'Load the selected Service into editServiceForm
         With editServiceForm
             ' The id comes from the hidden ServiceID column of the selected row. It must be set
             ' before ShowDialog so the dialog opens on that record.

@@ -38,21 +38,21 @@ Friend Class VehicleEditForm
 #Region "Form Methods"
     Private Sub LoadVehicle()
         ' The id is an Integer, so it is appended without quotes.
-        Dim odrItem As OleDbDataReader = AccessQuery.ExecuteQuery("SELECT * FROM Vehicle WHERE VehicleID = " & _vehicleId)
+        Dim vehicleReader As OleDbDataReader = AccessQuery.ExecuteQuery("SELECT * FROM Vehicle WHERE VehicleID = " & _vehicleId)
 
         ' If no row matches, the loop body never runs and the fields stay blank.
-        While odrItem.Read
-            VehicleNameTextBox.Text = odrItem("VehicleName")
-            MakeTextBox.Text = odrItem("Make")
-            ModelTextBox.Text = odrItem("Model")
-            ModelYearTextBox.Text = odrItem("ModelYear")
-            VINTextBox.Text = odrItem("VIN")
-            LicenseTextBox.Text = odrItem("LicenseNumber")
-            PurchaseDateTimePicker.Value = odrItem("PurchaseDate")
-            PurchasePriceTextBox.Text = odrItem("PurchasePrice")
+        While vehicleReader.Read
+            VehicleNameTextBox.Text = vehicleReader("VehicleName")
+            MakeTextBox.Text = vehicleReader("Make")
+            ModelTextBox.Text = vehicleReader("Model")
+            ModelYearTextBox.Text = vehicleReader("ModelYear")
+            VINTextBox.Text = vehicleReader("VIN")
+            LicenseTextBox.Text = vehicleReader("LicenseNumber")
+            PurchaseDateTimePicker.Value = vehicleReader("PurchaseDate")
+            PurchasePriceTextBox.Text = vehicleReader("PurchasePrice")
         End While
-        odrItem.Close()
-        odrItem = Nothing
+        vehicleReader.Close()
+        vehicleReader = Nothing
     End Sub
 
     ''' <summary>
