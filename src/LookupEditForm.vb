@@ -80,7 +80,7 @@ Class LookupEditForm
         If Len(Trim(LookupTextBox.Text)) = 0 Then
             MsgBox("You must enter a value.", , "Enter Valid Value")
         Else
-            'save the location
+            'save the service type
             SaveLookup()
             ' If SaveLookup throws, these lines never run, so the dialog stays open and the
             ' exception propagates to the caller.
